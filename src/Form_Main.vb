@@ -147,6 +147,11 @@ Public Class Form_Main
 
     Public Sub Donate_Set()
         'Se è già stato registrato, niente!
+        If PRG_Donate Then
+            Label_Donate.Text = "Registered version"
+        Else
+            Label_Donate.Text = "Donate && register"
+        End If
     End Sub
 
     Private Sub Timer_Update_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_Update.Tick
@@ -549,7 +554,7 @@ isLetter_Set:
                 Label_Status.Text = MSG_Status_InvalidWord
                 Exit Sub
             End If
-            If PRV_Players(PRV_Game_Player).s_Words.Contains(PRV_Word) Then
+            If PRV_Players(PRV_Game_Player).s_Words.Contains(PRV_Word & "|" & PRV_Word_Points) Then
                 Label_Status.Text = MSG_Status_WordPresent
                 Exit Sub
             End If
@@ -831,10 +836,9 @@ isLetter_Set:
                     Exit Sub
                 ElseIf PRV_Players(cont_player).s_PlayerName = TextBox_Rename.Tag Then
                     cont_rename = cont_player
-                    PRV_Players(cont_player).s_PlayerName = playerName
-                    Exit For
                 End If
             Next
+            PRV_Players(cont_rename).s_PlayerName = playerName
 
             For cont_player = 0 To ListView_Score.Items.Count - 1
                 If ListView_Score.Items.Item(cont_player).Tag = TextBox_Rename.Tag Then
