@@ -7,6 +7,13 @@ Public Class GameTests
         Return String.Join("", Enumerable.Range(0, 25).Select(Function(i) Cell(f, i).Tag))
     End Function
 
+    Private Shared Function Png(image As Drawing.Image) As Byte()
+        Using stream As New IO.MemoryStream
+            image.Save(stream, Drawing.Imaging.ImageFormat.Png)
+            Return stream.ToArray
+        End Using
+    End Function
+
     Private Shared Sub EndTurn(f As Form_Main)
         f.Button_EndTurn.PerformClick()
         Tick(f.Timer_Turn)
@@ -23,6 +30,7 @@ Public Class GameTests
         Assert.Equal("Player: Ann", f.Label_Player.Text)
         Assert.Equal(1, f.ComboBox_MaxPlayers.SelectedIndex)
         Assert.Equal(2, f.ComboBox_TimeTurn.SelectedIndex)
+        Assert.Equal(Png(f.ImageList_Numers1.Images(3)), Png(f.PB_Timer_Min.Image))
         Assert.False(f.CK_NewVersion.Checked)
         Assert.False(f.Timer_Turn.Enabled)
     End Sub
