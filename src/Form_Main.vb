@@ -146,7 +146,6 @@ Public Class Form_Main
     End Sub
 
     Public Sub Donate_Set()
-        'Se è già stato registrato, niente!
         If PRG_Donate Then
             Label_Donate.Text = "Registered version"
         Else
