@@ -516,6 +516,9 @@ isLetter_Set:
             If my_MsgBox("End this game and start a new one?", MessageBoxIcon.Question, True) = Windows.Forms.DialogResult.No Then Exit Sub
         End If
 
+        ' A new game during the wait between turns stops its countdown and blinking.
+        Timer_WaitTurn.Enabled = False
+        Timer_Blink.Enabled = False
         PRV_Game_Player = 1
         PRV_Game_Started = True
 

@@ -63,7 +63,7 @@ Public Class GameTests
 
     <Fact>
     Public Sub NewGame_DuringAGame_AsksFirst()
-        Dim f = Start()
+        Dim f = Start("maxPlayers=2")
         Pick(f, 0, 1, 2, 3)
         f.Button_Add_Word.PerformClick()
 
@@ -71,12 +71,17 @@ Public Class GameTests
             f.Button_NewGame.PerformClick()
             Assert.Single(boxes.Texts)
         End Using
-        Assert.Equal({"1. Player 1 (8 points)"}, Chart(f))
+        Assert.Equal({"1. Player 1 (8 points)", "2. Player 2 (0 points)"}, Chart(f))
 
+        ' Confirmed while waiting for the next player: the wait ends with the old game.
+        EndTurn(f)
         Using boxes As New MessageBoxes(DialogResult.Yes)
             f.Button_NewGame.PerformClick()
         End Using
-        Assert.Equal({"1. Player 1 (0 points)"}, Chart(f))
+        Assert.Equal({"1. Player 2 (0 points)", "2. Player 1 (0 points)"}, Chart(f))
+        Assert.False(f.Timer_WaitTurn.Enabled)
+        Assert.False(f.Timer_Blink.Enabled)
+        Assert.Equal("Player: Player 1", f.Label_Player.Text)
     End Sub
 
     <Fact>
