@@ -266,8 +266,6 @@ Public Class Form_Main
 
     Private Sub Init_PB_Letters()
 
-        Dim pos_x As Integer = 0
-        Dim pos_y As Integer = 0
         Dim pos_w As Integer = 50
         Dim pos_h As Integer = 50
         ' A 50 px cell plus a 6 px gap: column 4 sits at 10 + 4 * 56 = 234, the same spot as the
@@ -634,9 +632,6 @@ isLetter_Set:
                 ListView_Words.Items.Clear()
                 ListView_Words.Groups.Clear()
                 ListView_Words.Groups.Add("ListViewGroup_Words", "Player")
-                cont_player = 0
-                cont_word = 0
-                cont_score = 0
                 For cont_score = 0 To ListView_Score.Items.Count - 1
                     For cont_player = 1 To PRV_Players.Length - 1
                         ' Words are grouped per player in chart order and matched by name, which
@@ -733,13 +728,9 @@ isLetter_Set:
 
         Dim lviGroup_WordScore As ListViewItem
 
-        Dim strTmp As String = ""
-
         Dim countCurrentPlayer As Integer = 0
 
         'Sort by Score
-        cont_findFP = 0
-
         PRV_Scores = New ArrayList
         For cont_findFP = 1 To PRV_Players.Count - 1
             ' Scores are padded to 4 digits so the string sort orders them by value, e.g. 31
