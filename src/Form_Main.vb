@@ -97,7 +97,7 @@ Public Class Form_Main
         ' rewritten here.
         If Not PRG_Donate And PRV_Game_MaxPlayers > 2 Then
             PRV_Game_MaxPlayers = 2
-            ComboBox_MaxPlayers.SelectedIndex = 1
+            ComboBox_MaxPlayers.SelectedIndex = PRV_Game_MaxPlayers - 1
         ElseIf PRG_Donate Then
             Label_Donate.Text = "Registered version"
         End If
@@ -327,7 +327,7 @@ Public Class Form_Main
 
     Private Sub Empty_PB_Letters()
         Dim cont_letter As Integer
-        For cont_letter = 0 To 24
+        For cont_letter = 0 To PRV_PB_Letters.Count - 1
             PRV_PB_Letters(cont_letter).Image = PB_Empty_Box_y50.Image
             ' "-" marks an empty cell, which ImageBox_Letter_Click ignores.
             PRV_PB_Letters(cont_letter).Tag = "-"
@@ -432,7 +432,7 @@ isLetter_Set:
 
                         Application.DoEvents()
                         cont_Letters += 1
-                        If cont_Letters > 24 Then Exit Do
+                        If cont_Letters > PRV_PB_Letters.Count - 1 Then Exit Do
                     Loop
                     ' 5 vowels are enough; otherwise another vowel sweep runs over the grid as it
                     ' stands.
