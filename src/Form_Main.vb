@@ -721,34 +721,34 @@ isLetter_Set:
     End Sub
 
     Private Sub update_ScoreChart()
-        Dim cont_findFP As Integer = 0
+        Dim cont_player As Integer = 0
 
         Dim ArrayPlayers As New ArrayList
         Dim arrNewRecord() As String
 
         Dim lviGroup_WordScore As ListViewItem
 
-        Dim countCurrentPlayer As Integer = 0
+        Dim cont_position As Integer = 0
 
         'Sort by Score
         PRV_Scores = New ArrayList
-        For cont_findFP = 1 To PRV_Players.Count - 1
+        For cont_player = 1 To PRV_Players.Count - 1
             ' Scores are padded to 4 digits so the string sort orders them by value, e.g. 31
             ' becomes "0031"; this holds only up to 9999.
-            ArrayPlayers.Add(PRV_Players(cont_findFP).s_PlayerScore.ToString.PadLeft(4, "0") & "|" & PRV_Players(cont_findFP).s_PlayerName)
+            ArrayPlayers.Add(PRV_Players(cont_player).s_PlayerScore.ToString.PadLeft(4, "0") & "|" & PRV_Players(cont_player).s_PlayerName)
         Next
         ArrayPlayers.Sort()
         ListView_Score.Items.Clear()
         ' Walking the ascending sort backwards puts the highest first; equal scores then run in
         ' descending name order.
-        For cont_findFP = ArrayPlayers.Count - 1 To 0 Step -1
-            PRV_Scores.Add(ArrayPlayers(cont_findFP))
-            arrNewRecord = ArrayPlayers(cont_findFP).Split("|")
-            countCurrentPlayer += 1
+        For cont_player = ArrayPlayers.Count - 1 To 0 Step -1
+            PRV_Scores.Add(ArrayPlayers(cont_player))
+            arrNewRecord = ArrayPlayers(cont_player).Split("|")
+            cont_position += 1
 
 
             lviGroup_WordScore = New ListViewItem
-            lviGroup_WordScore.Text = countCurrentPlayer & ". " & arrNewRecord(1) & " (" & Convert.ToInt32(arrNewRecord(0)) & " points)"
+            lviGroup_WordScore.Text = cont_position & ". " & arrNewRecord(1) & " (" & Convert.ToInt32(arrNewRecord(0)) & " points)"
             lviGroup_WordScore.Group = ListView_Score.Groups("ListViewGroup_Score")
             lviGroup_WordScore.Tag = arrNewRecord(1)
             ListView_Score.Items.Add(lviGroup_WordScore)
