@@ -851,7 +851,7 @@ isLetter_Set:
     End Sub
 
     Private Sub ListView_Score_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView_Score.MouseClick
-        If e.Button() = Windows.Forms.MouseButtons.Right And ListView_Score.SelectedItems.Count > 0 Then
+        If e.Button = Windows.Forms.MouseButtons.Right And ListView_Score.SelectedItems.Count > 0 Then
             ' The chart item's Tag holds the player name.
             TSM_RenamePlayer.Tag = ListView_Score.SelectedItems(0).Tag
             CMS_Score.Show(Cursor.Position)
